@@ -1,0 +1,51 @@
+Public Class Frm_calcreducelist
+    Private Sub Frm_calcreduce_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' Reset on every open so that a cancel leaves E empty; only the two discount buttons set E
+        ' to "2".
+        myFormParameterStrC = 0
+        myFormParameterStrB = 0
+        myFormParameterStrE = ""
+    End Sub
+    Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReducepercent.Click
+        Dim cc As Decimal = 0.0
+        ' CDec throws if the calculator text is not numeric.
+        cc = CDec(Me.Calc.Text)
+        myFormParameterStrC = cc
+        myFormParameterStrE = "2"
+        Me.Close()
+    End Sub
+
+    Private Sub BtnReducemoney_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReducemoney.Click
+        myFormParameterStrB = CDec(Me.Calc.Text)
+        myFormParameterStrC = 0
+        myFormParameterStrE = "2"
+        Me.Close()
+    End Sub
+
+    Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Frm_calcreduce_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            SendKeys.SendWait("{Tab}")
+        ElseIf e.KeyCode = Keys.Down Then
+            SendKeys.SendWait("{Tab}")
+        ElseIf e.KeyCode = Keys.Up Then
+            SendKeys.SendWait("+{Tab}")
+        ElseIf e.KeyCode = Keys.F2 Then
+            ' F2 hands back the raw text in A and leaves E unset.
+            myFormParameterStrA = Me.Calc.Text
+            Me.Close()
+        ElseIf e.KeyCode = Keys.F9 Then
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub Frm_calcreduce_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+        ' KeyDown already turns Enter into Tab, so the carriage return is swallowed here.
+        If e.KeyChar = vbCr Then
+            e.Handled = True
+        End If
+    End Sub
+End Class
