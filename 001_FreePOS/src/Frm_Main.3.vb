@@ -385,7 +385,7 @@ Partial Public Class Frm_Main
         End If
 
         ' Must run before CalcAmount so the new line discount is used in the recalculated Amount.
-        CalcReducelist()
+        Me.CalcReducelist()
         CalcAmount()
         CalcTax()
         AddSaledetail()

@@ -1,0 +1,5 @@
+''' <summary>
+''' Shown by My.Application while Frm_Main loads.
+''' </summary>
+Public NotInheritable Class SplashScreen
+End Class
