@@ -96,6 +96,7 @@ Partial Public Class Frm_Main
                 ShowCompany()
 
                 LbTax.Text = mySetTax
+                LbTaxrate.Text = myTaxrate
                 ' A value other than 1, 2 or 3 leaves the three tax buttons as they were.
                 If LbTax.Text = "1" Then
                     LbTaxdetail1.Text = "สินค้ารวมภาษี"
