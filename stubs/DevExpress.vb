@@ -217,12 +217,15 @@ Namespace DevExpress.XtraGrid
             Next
         End Sub
 
-        Friend Sub ShowFocus(ByVal rowHandle As Integer)
+        ''' <summary>Moves the current cell to the row; Nothing leaves the cell, as before a row is deleted.</summary>
+        Friend Sub ShowFocus(ByVal rowHandle As Integer?)
             If CurrentCellAddress.Y = rowHandle Then Exit Sub
             mSyncing = True
             Try
-                If rowHandle >= 0 AndAlso rowHandle < Rows.Count AndAlso Columns.Count > 0 Then
-                    CurrentCell = Rows(rowHandle).Cells(0)
+                If rowHandle Is Nothing Then
+                    CurrentCell = Nothing
+                ElseIf rowHandle >= 0 AndAlso rowHandle < Rows.Count AndAlso Columns.Count > 0 Then
+                    CurrentCell = Rows(rowHandle.Value).Cells(0)
                 End If
             Catch
             Finally
@@ -467,6 +470,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub DeleteRow(ByVal rowHandle As Integer)
             Dim mRow As DataRow = GetRow(rowHandle)
             If mRow Is Nothing Then Exit Sub
+            GridControl.ShowFocus(Nothing)
             mRow.Delete()
             If mRow Is mNewRow Then
                 mNewRow = Nothing

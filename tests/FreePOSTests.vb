@@ -64,4 +64,353 @@ Public Class FreePOSTests
                    Assert.Equal(1L, Scalar("Select Saledocrun From Docno"))
                End Sub)
     End Sub
+
+    Private mChange As String
+
+    ''' <summary>Pays the amount in the payment dialog, notes the change, and closes the sale.</summary>
+    Private Function Pay(ByVal amount As String, ByVal ParamArray printed() As Action(Of Form)) As Action(Of Form)
+        Return Sub(f)
+                   Dim mReceive As Frm_Recevie = CType(f, Frm_Recevie)
+                   mReceive.TxtRecevie.Text = amount
+                   Ui.Answer(printed)
+                   mReceive.BtnEnter.PerformClick()
+                   mChange = mReceive.TxtChange.Text
+                   mReceive.Button5.PerformClick()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub F13_Payment_previews_the_receipt_and_closes_the_sale()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   Sell(mForm, "101", "102")
+                   Dim mReport As String = ""
+                   Ui.Answer(Pay("200", Sub(f)
+                                            mReport = f.Text & vbLf & f.Controls("TxtReport").Text
+                                            f.Close()
+                                        End Sub))
+                   mForm.BtnReceive.PerformClick()
+                   Assert.StartsWith("Preview - Rep_saletaxbillreceipttax.mrt", mReport)
+                   Assert.Contains("Companyname = My Shop", mReport)
+                   Assert.Contains("Thaibaht = เก้าสิบบาทถ้วน", mReport)
+                   Assert.Contains("00001", mReport)
+                   Assert.Equal("110.00", mChange)
+                   Assert.Equal("-", mForm.LbDocno.Text)
+                   Assert.Equal(0, mForm.GridView.RowCount)
+                   Assert.Equal("0.00", mForm.TxtTotal.Text)
+               End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("2")>
+    <InlineData("3")>
+    Public Sub F13_Payment_prints_a_slip_by_printtype(ByVal printtype As String)
+        Dim mFolder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim mBefore As Integer = If(Directory.Exists(mFolder), Directory.GetFiles(mFolder, "*.pdf").Length, 0)
+        Ui.Run(Sub()
+                   Exec("Update Company Set Printtype='" & printtype & "'")
+                   Dim mForm As Frm_Main = Start()
+                   Sell(mForm, "101")
+                   Ui.Answer(Pay("100"))
+                   mForm.BtnReceive.PerformClick()
+                   Assert.Equal("50.00", mChange)
+               End Sub)
+        Dim mWait As Stopwatch = Stopwatch.StartNew()
+        Do Until Directory.Exists(mFolder) AndAlso Directory.GetFiles(mFolder, "*.pdf").Length > mBefore OrElse mWait.Elapsed.TotalSeconds > 30
+            Threading.Thread.Sleep(200)
+        Loop
+        Assert.True(Directory.GetFiles(mFolder, "*.pdf").Length > mBefore, "no slip in " & mFolder)
+    End Sub
+
+    <Fact>
+    Public Sub F13_Payment_refuses_short_or_non_numeric_money()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   Sell(mForm, "101")
+                   Ui.Answer(Sub(f)
+                                 Dim mReceive As Frm_Recevie = CType(f, Frm_Recevie)
+                                 Ui.Answer(Reply(), Reply())
+                                 mReceive.TxtRecevie.Text = "40"
+                                 mReceive.BtnEnter.PerformClick()
+                                 mReceive.BtnClear.PerformClick()
+                                 mReceive.BtnDot.PerformClick()
+                                 mReceive.BtnDot.PerformClick()
+                                 mReceive.BtnEnter.PerformClick()
+                                 mReceive.Close()
+                             End Sub,
+                             Sub(f)
+                                 Dim mReceive As Frm_Recevie = CType(f, Frm_Recevie)
+                                 Ui.Answer(Reply())
+                                 mReceive.TxtRecevie.Text = "60"
+                                 mReceive.Button5.PerformClick()
+                                 mReceive.Close()
+                             End Sub)
+                   mForm.BtnReceive.PerformClick()
+                   mForm.BtnReceive.PerformClick()
+                   Assert.Equal({"ยอดที่รับมา น้อยกว่ายอดที่ชำระ ", "ต้องกรอกเป็นตัวเลขเท่านั้น ", "เงินทอนยังไม่ได้คำนวณ กรุณากด Enter"}, Ui.Messages)
+                   Assert.Equal("00001", mForm.LbDocno.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F13_Tax_mode_3_previews_the_plain_bill()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   Sell(mForm, "201")
+                   mForm.BtnTypetax1.PerformClick()
+                   mForm.BtnTypetax2.PerformClick()
+                   Dim mTitle As String = ""
+                   Ui.Answer(Pay("65.50", Sub(f)
+                                              mTitle = f.Text
+                                              f.Close()
+                                          End Sub))
+                   mForm.BtnReceive.PerformClick()
+                   Assert.Equal("Preview - Rep_saletempbill.mrt", mTitle)
+                   Assert.Equal("0.00", mChange)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F02_Database_setup_saves_the_options_and_connects()
+        Ui.Run(Sub()
+                   File.Delete(Ui.Database)
+                   Ui.Answer(Reply(), Reply())
+                   Dim mForm As Frm_Main = Start()
+                   Ui.Reset()
+                   mForm.Btn_Adddata.PerformClick()
+                   mForm.Btn_Adddata.PerformClick()
+                   Dim mSetup As Frm_Datalogin = Application.OpenForms.OfType(Of Frm_Datalogin).Single()
+                   Dim mSaved As String = File.ReadAllLines(Path.Combine(Ui.Folder, "DatabaseOption.txt"))(1)
+                   Assert.Equal(mSaved, mSetup.txt_accdata.Text)
+                   Ui.Answer(Reply(DialogResult.Cancel))
+                   mSetup.btn_openfile.PerformClick()
+                   Assert.Equal(mSaved, mSetup.txt_accdata.Text)
+                   mSetup.txt_accdata.Text = ""
+                   Ui.Answer(Reply())
+                   mSetup.btn_connect.PerformClick()
+                   Assert.Equal("กรุณาเลือกฐานข้อมูลที่ต้องการ", Ui.Messages.Last())
+                   mSetup.txt_accdata.Text = Ui.Database
+                   Ui.Answer(Reply())
+                   mSetup.btn_save.PerformClick()
+                   Assert.Equal({"0", Ui.Database, "1"}, File.ReadAllLines(Path.Combine(Ui.Folder, "DatabaseOption.txt")))
+                   mSetup.btn_connect.PerformClick()
+                   Assert.Equal("C-Database Status : Access Database [ " & Ui.Database & " ]", mForm.LbDataStatus.Text)
+                   Assert.True(mForm.LbConnect.Visible)
+                   Assert.True(mSetup.IsDisposed)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F03_Unknown_code_adds_nothing_and_empty_input_warns()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   Sell(mForm, "999")
+                   Ui.Answer(Reply())
+                   Sell(mForm, "")
+                   Assert.Equal(0, mForm.GridView.RowCount)
+                   Assert.Equal("-", mForm.LbDocno.Text)
+                   Assert.Equal({"กรุณาป้อนข้อมูลโปรดตรวจสอบ !"}, Ui.Messages)
+                   Assert.Equal(0L, Scalar("Select Count(*) From Salehead"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F03_Keypad_back_and_clear_edit_the_input()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   mForm.Btn2.PerformClick()
+                   mForm.BtnDot.PerformClick()
+                   mForm.Btn5.PerformClick()
+                   Assert.Equal("2.5", mForm.TxtAdd.Text)
+                   mForm.Btnback.PerformClick()
+                   Assert.Equal("2.", mForm.TxtAdd.Text)
+                   mForm.BtnDelate.PerformClick()
+                   Assert.Equal("", mForm.TxtAdd.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F03_Enter_key_in_the_input_sells()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   mForm.TxtAdd.Text = "102"
+                   Ui.Invoke(mForm, "TxtAdd_KeyDown", mForm.TxtAdd, New KeyEventArgs(Keys.Enter))
+                   Assert.Equal(1, mForm.GridView.RowCount)
+                   Assert.Equal(49L, Scalar("Select Quan From Stcode Where Stcode='102'"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F04_Search_picks_a_product_to_sell()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   Dim mRows As Integer
+                   Ui.Answer(Sub(f)
+                                 Dim mSearch As ClassLibrary.Frm_Search = CType(f, ClassLibrary.Frm_Search)
+                                 mSearch.TxtSeek.Text = "tea"
+                                 mRows = mSearch.GridStcode.Rows.Count
+                                 Ui.Invoke(mSearch, "PickStcode")
+                             End Sub,
+                             Sub(f) f.Close())
+                   mForm.ButtonSearch.PerformClick()
+                   mForm.ButtonSearch.PerformClick()
+                   Assert.Equal(1, mRows)
+                   Assert.Equal(1, mForm.GridView.RowCount)
+                   Assert.Equal("102", mForm.GridView.GetFocusedRowCellValue("Stcode"))
+                   Assert.Equal(49L, Scalar("Select Quan From Stcode Where Stcode='102'"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F05_Quantity_and_price_of_the_focused_line()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   Sell(mForm, "101")
+                   mForm.TxtAdd.Text = "3"
+                   mForm.BtnQuan.PerformClick()
+                   mForm.TxtAdd.Text = "45"
+                   mForm.BtnAddprice.PerformClick()
+                   Assert.Equal(135D, mForm.GridView.GetFocusedRowCellValue("Amount"))
+                   Assert.Equal("135.00", mForm.TxtTotal.Text)
+                   Assert.Equal(97L, Scalar("Select Quan From Stcode Where Stcode='101'"))
+                   Assert.Equal(135L, Scalar("Select Totalall From Salehead"))
+               End Sub)
+    End Sub
+
+    Private Function Discount(ByVal amount As String, ByVal button As String) As Action(Of Form)
+        Return Sub(f)
+                   f.Controls("Calc").Text = amount
+                   CType(f.Controls(button), Button).PerformClick()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub F06_Bill_discount_in_percent_or_money()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   Sell(mForm, "101", "102")
+                   Ui.Answer(Discount("10", "BtnReducepercent"))
+                   mForm.BtnReduce.PerformClick()
+                   Assert.Equal("9.00", mForm.LbReduceitemmoney.Text)
+                   Assert.Equal("81.00", mForm.TxtTotal.Text)
+                   Ui.Answer(Discount("20", "BtnReducemoney"))
+                   mForm.BtnReduce.PerformClick()
+                   Assert.Equal("70.00", mForm.TxtTotal.Text)
+                   Assert.Equal(20L, Scalar("Select Totalreducemoney From Salehead"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F07_Line_discount_in_percent_or_money()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   Sell(mForm, "102", "101", "101")
+                   Ui.Answer(Discount("10", "BtnReducepercent"))
+                   mForm.BtnReducelist.PerformClick()
+                   Assert.Equal(10D, mForm.GridView.GetRowCellValue(1, mForm.GridView.Columns("Reduceitemmoney")))
+                   Assert.Equal(90D, mForm.GridView.GetRowCellValue(1, mForm.GridView.Columns("Amount")))
+                   mForm.Button23.PerformClick()
+                   Ui.Answer(Discount("5", "BtnReducemoney"))
+                   mForm.BtnReducelist.PerformClick()
+                   Assert.Equal(35D, mForm.GridView.GetRowCellValue(0, mForm.GridView.Columns("Amount")))
+                   Assert.Equal("125.00", mForm.TxtTotal.Text)
+                   Assert.Equal(90L, Scalar("Select Amount From Saledetail Where Stcode='101'"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F08_Customer_code_fills_the_customer_or_falls_back_to_cash()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   mForm.TxtAdd.Text = "C01"
+                   mForm.BtnRemoveCustomer.PerformClick()
+                   Assert.Equal("Somchai", mForm.LbArname.Text)
+                   Assert.Equal("0812345678", mForm.LbArtel.Text)
+                   Assert.Equal("C01", Scalar("Select Arcode From Salehead Where Docno='00001'"))
+                   mForm.TxtAdd.Text = "X9"
+                   mForm.BtnRemoveCustomer.PerformClick()
+                   Assert.Equal("-", mForm.LbArcode.Text)
+                   Assert.Equal("สด", mForm.LbArname.Text)
+                   Assert.Equal("-", Scalar("Select Arcode From Salehead Where Docno='00001'"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F09_Tax_mode_goes_included_added_none()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   Sell(mForm, "101")
+                   Assert.Equal({"50.00", "46.73", "3.27"}, {mForm.LbTotalall.Text, mForm.LbTotaltrade.Text, mForm.LbTotaltax.Text})
+                   mForm.BtnTypetax1.PerformClick()
+                   Assert.Equal({"2", "53.50", "50.00", "3.50"}, {mForm.LbTax.Text, mForm.LbTotalall.Text, mForm.LbTotaltrade.Text, mForm.LbTotaltax.Text})
+                   mForm.BtnTypetax2.PerformClick()
+                   Assert.Equal({"3", "50.00", "50.00", "0.00"}, {mForm.LbTax.Text, mForm.LbTotalall.Text, mForm.LbTotaltrade.Text, mForm.LbTotaltax.Text})
+                   mForm.BtnTypetax3.PerformClick()
+                   Assert.Equal("1", mForm.LbTax.Text)
+                   Assert.True(mForm.BtnTypetax1.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F10_Remove_a_line_then_all_lines_gives_the_stock_back()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   Sell(mForm, "101", "101", "102")
+                   mForm.Button23.PerformClick()
+                   mForm.BtnRemoveitem.PerformClick()
+                   Assert.Equal(1, mForm.GridView.RowCount)
+                   Assert.Equal(100L, Scalar("Select Quan From Stcode Where Stcode='101'"))
+                   Assert.Equal("102", Scalar("Select Group_Concat(Stcode) From Saledetail"))
+                   Assert.Equal("40.00", mForm.TxtTotal.Text)
+                   mForm.BtnRemoveallitem.PerformClick()
+                   Assert.Equal(0, mForm.GridView.RowCount)
+                   Assert.Equal(50L, Scalar("Select Quan From Stcode Where Stcode='102'"))
+                   Assert.Equal(0L, Scalar("Select Count(*) From Saledetail"))
+                   Assert.Equal("0.00", mForm.TxtTotal.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F11_Move_the_focus_up_and_down_the_lines()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   Sell(mForm, "101", "102", "201")
+                   Assert.Equal(2, mForm.GridView.FocusedRowHandle)
+                   mForm.Button23.PerformClick()
+                   mForm.Button23.PerformClick()
+                   mForm.Button23.PerformClick()
+                   Assert.Equal(0, mForm.GridView.FocusedRowHandle)
+                   mForm.Button22.PerformClick()
+                   Assert.Equal(1, mForm.GridView.FocusedRowHandle)
+                   mForm.Button22.PerformClick()
+                   mForm.Button22.PerformClick()
+                   Assert.Equal(2, mForm.GridView.FocusedRowHandle)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F12_Cancel_the_sale_gives_the_stock_back_and_deletes_the_bill()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   Sell(mForm, "101", "102", "102")
+                   mForm.BtnCancalall.PerformClick()
+                   Assert.Equal("-", mForm.LbDocno.Text)
+                   Assert.Equal(0, mForm.GridView.RowCount)
+                   Assert.Equal(100L, Scalar("Select Quan From Stcode Where Stcode='101'"))
+                   Assert.Equal(50L, Scalar("Select Quan From Stcode Where Stcode='102'"))
+                   Assert.Equal(0L, Scalar("Select Count(*) From Salehead"))
+                   Assert.Equal(0L, Scalar("Select Count(*) From Saledetail"))
+                   Sell(mForm, "201")
+                   Assert.Equal("00002", mForm.LbDocno.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F14_Exit_closes_the_main_window()
+        Ui.Run(Sub()
+                   Dim mForm As Frm_Main = Start()
+                   mForm.BtnExit.PerformClick()
+                   Assert.False(mForm.Visible)
+               End Sub)
+    End Sub
 End Class

@@ -14,10 +14,12 @@ Imports Mono.Data.Sqlite
 ''' </summary>
 Public Module Ui
     Private ReadOnly mWork As New BlockingCollection(Of Action)
-    Private ReadOnly mAnswers As New Queue(Of Action(Of Form))
+    Private ReadOnly mAnswers As New List(Of Action(Of Form))
+    Private mInsertAt As Integer = -1
     Private ReadOnly mSeen As New HashSet(Of Form)
     Private mThread As Thread
     Private mUnanswered As String
+    Private mFailure As Exception
     Public Messages As New List(Of String)
 
     Public ReadOnly Property Folder As String = AppDomain.CurrentDomain.BaseDirectory
@@ -36,6 +38,7 @@ Public Module Ui
                           Try
                               Reset()
                               body()
+                              If mFailure IsNot Nothing Then ExceptionDispatchInfo.Capture(mFailure).Throw()
                               If mUnanswered IsNot Nothing Then Throw New Exception("Unanswered dialog: " & mUnanswered)
                               If mAnswers.Count > 0 Then Throw New Exception(mAnswers.Count & " dialog(s) expected but not opened")
                           Catch ex As Exception
@@ -64,20 +67,43 @@ Public Module Ui
         For Each mForm As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not mForm.Modal OrElse Not mForm.Visible OrElse mSeen.Contains(mForm) Then Continue For
             mSeen.Add(mForm)
+            AddHandler mForm.VisibleChanged, AddressOf Hidden
             If IsMessageBox(mForm) Then Messages.Add(MessageText(mForm))
             If mAnswers.Count = 0 Then
                 mUnanswered = mForm.Text & " " & MessageText(mForm)
                 mForm.BeginInvoke(New Action(AddressOf mForm.Close))
             Else
-                Dim mAnswer As Action(Of Form) = mAnswers.Dequeue()
-                mForm.BeginInvoke(New Action(Sub() mAnswer(mForm)))
+                Dim mAnswer As Action(Of Form) = mAnswers(0)
+                mAnswers.RemoveAt(0)
+                mForm.BeginInvoke(New Action(Sub()
+                                                 Dim mOuter As Integer = mInsertAt
+                                                 mInsertAt = 0
+                                                 Try
+                                                     mAnswer(mForm)
+                                                 Catch ex As Exception
+                                                     mFailure = If(mFailure, ex)
+                                                     mForm.Close()
+                                                 Finally
+                                                     mInsertAt = mOuter
+                                                 End Try
+                                             End Sub))
             End If
         Next
     End Sub
 
+    Private Sub Hidden(ByVal sender As Object, ByVal e As EventArgs)
+        If Not CType(sender, Form).Visible Then mSeen.Remove(CType(sender, Form))
+    End Sub
+
+    ''' <summary>Answers queued while a dialog is being answered come before the ones queued earlier.</summary>
     Public Sub Answer(ByVal ParamArray answers() As Action(Of Form))
         For Each mAnswer As Action(Of Form) In answers
-            mAnswers.Enqueue(mAnswer)
+            If mInsertAt < 0 Then
+                mAnswers.Add(mAnswer)
+            Else
+                mAnswers.Insert(mInsertAt, mAnswer)
+                mInsertAt += 1
+            End If
         Next
     End Sub
 
@@ -106,11 +132,12 @@ Public Module Ui
         End Try
     End Function
 
-    Private Sub Reset()
+    Public Sub Reset()
         mAnswers.Clear()
         mSeen.Clear()
         Messages.Clear()
         mUnanswered = Nothing
+        mFailure = Nothing
         File.Delete(Database)
         Exec(File.ReadAllText(Path.Combine(Folder, "Data", "RenbeTo.sql")))
         Exec("Insert Into Stcode Values ('101','Coffee','cup',50,30,100),('102','Tea','cup',40,20,50),('201','Cake','pc',65.5,40,10)")

@@ -407,7 +407,7 @@ Public Class Frm_Recevie
             TxtTotalall.Text = 0
         End If
 
-        If CDec(TxtRecevie.Text) < CDec(TxtTotalall.Text) Then
+        If Not IsNumeric(TxtRecevie.Text) OrElse CDec(TxtRecevie.Text) < CDec(TxtTotalall.Text) Then
             TxtChange.Text = 0
         Else
             If TxtRecevie.Text = "" Then
