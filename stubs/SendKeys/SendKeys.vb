@@ -5,7 +5,7 @@
 Namespace Global.System.Windows.Forms
     Friend NotInheritable Class SendKeys
         Public Shared Sub SendWait(ByVal keys As String)
-            Dim mForm As Form = Form.ActiveForm
+            Dim mForm As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.ContainsFocus)
             If mForm Is Nothing Then Exit Sub
             mForm.SelectNextControl(mForm.ActiveControl, Not keys.StartsWith("+"), True, True, True)
         End Sub
