@@ -51,8 +51,6 @@ Public Class Frm_Search
             PickStcode()
         ElseIf e.KeyCode = Keys.Escape Then
             Me.Close()
-        ElseIf e.KeyCode = Keys.Down AndAlso TxtSeek.Focused Then
-            GridStcode.Focus()
         End If
     End Sub
 End Class

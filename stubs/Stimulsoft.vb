@@ -25,10 +25,7 @@ Namespace Stimulsoft.Report
         Public Sub Compile()
         End Sub
 
-        Public Property Item(ByVal name As String) As Object
-            Get
-                Return If(mItems.ContainsKey(name), mItems(name), Nothing)
-            End Get
+        Public WriteOnly Property Item(ByVal name As String) As Object
             Set(ByVal value As Object)
                 mItems(name) = value
             End Set

@@ -395,7 +395,8 @@ Public Class Frm_Recevie
 
     ''' <summary>
     ''' Keeps the box from being empty: clearing it writes "0", which raises TextChanged once more
-    ''' with a non-empty value. The change label drops to 0 while the amount is below the total.
+    ''' with a non-empty value. The change label drops to 0 while the amount is below the total or
+    ''' is not a number.
     ''' </summary>
     Private Sub TxtRecevie_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtRecevie.TextChanged
 
