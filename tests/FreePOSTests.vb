@@ -84,16 +84,12 @@ Public Class FreePOSTests
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    Sell(mForm, "101", "102")
-                   Dim mReport As String = ""
-                   Ui.Answer(Pay("200", Sub(f)
-                                            mReport = f.Text & vbLf & f.Controls("TxtReport").Text
-                                            f.Close()
-                                        End Sub))
+                   Ui.Answer(Pay("200", ReadReport()))
                    mForm.BtnReceive.PerformClick()
-                   Assert.StartsWith("Preview - Rep_saletaxbillreceipttax.mrt", mReport)
-                   Assert.Contains("Companyname = My Shop", mReport)
-                   Assert.Contains("Thaibaht = เก้าสิบบาทถ้วน", mReport)
-                   Assert.Contains("00001", mReport)
+                   Assert.StartsWith("Preview - Rep_saletaxbillreceipttax.mrt" & vbLf, Ui.Report)
+                   Assert.Contains("Companyname = My Shop", Ui.Report)
+                   Assert.Contains("Thaibaht = เก้าสิบบาทถ้วน", Ui.Report)
+                   Assert.Contains("00001", Ui.Report)
                    Assert.Equal("110.00", mChange)
                    Assert.Equal("-", mForm.LbDocno.Text)
                    Assert.Equal(0, mForm.GridView.RowCount)
@@ -159,13 +155,9 @@ Public Class FreePOSTests
                    Sell(mForm, "201")
                    mForm.BtnTypetax1.PerformClick()
                    mForm.BtnTypetax2.PerformClick()
-                   Dim mTitle As String = ""
-                   Ui.Answer(Pay("65.50", Sub(f)
-                                              mTitle = f.Text
-                                              f.Close()
-                                          End Sub))
+                   Ui.Answer(Pay("65.50", ReadReport()))
                    mForm.BtnReceive.PerformClick()
-                   Assert.Equal("Preview - Rep_saletempbill.mrt", mTitle)
+                   Assert.StartsWith("Preview - Rep_saletempbill.mrt" & vbLf, Ui.Report)
                    Assert.Equal("0.00", mChange)
                End Sub)
     End Sub

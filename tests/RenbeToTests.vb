@@ -97,23 +97,16 @@ Public Class RenbeToTests
     Public Sub R06_Print_the_stock_report_or_open_its_design()
         Ui.Run(Sub()
                    Dim mForm As Frm_adjuststock = Start()
-                   Dim mReport As String = ""
-                   Ui.Answer(Sub(f)
-                                 mReport = f.Text & vbLf & f.Controls("TxtReport").Text
-                                 f.Close()
-                             End Sub, Sub(f)
-                                          mReport = f.Text
-                                          f.Close()
-                                      End Sub)
+                   Ui.Answer(ReadReport(), ReadReport())
                    mForm.ToolStripPrint.PerformClick()
-                   Assert.StartsWith("Preview - Rep_stock.mrt", mReport)
-                   Assert.Contains("Companyname = My Shop", mReport)
-                   Assert.Contains("Printname = " & Environment.UserName, mReport)
-                   Assert.Contains("201" & vbTab & "Cake", mReport)
+                   Assert.StartsWith("Preview - Rep_stock.mrt" & vbLf, Ui.Report)
+                   Assert.Contains("Companyname = My Shop", Ui.Report)
+                   Assert.Contains("Printname = " & Environment.UserName, Ui.Report)
+                   Assert.Contains("201" & vbTab & "Cake", Ui.Report)
                    mForm.TxtBegincode.Text = "X"
                    mForm.TxtEndcode.Text = "Y"
                    mForm.ToolStripDesign.PerformClick()
-                   Assert.Equal("Design - Rep_stock.mrt", mReport)
+                   Assert.StartsWith("Design - Rep_stock.mrt" & vbLf, Ui.Report)
                    Ui.Answer(Reply())
                    mForm.ToolStripPrint.PerformClick()
                    Assert.Equal("ไม่พบข้อมูล โปรดตรวจสอบ !", Ui.Messages.Single())

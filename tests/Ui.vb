@@ -21,6 +21,7 @@ Public Module Ui
     Private mUnanswered As String
     Private mFailure As Exception
     Public Messages As New List(Of String)
+    Public Report As String
 
     Public ReadOnly Property Folder As String = AppDomain.CurrentDomain.BaseDirectory
     Public ReadOnly Property Database As String = Path.Combine(Folder, "Data", "RenbeTo.mdb")
@@ -112,6 +113,14 @@ Public Module Ui
         Return Sub(f) f.DialogResult = result
     End Function
 
+    ''' <summary>Notes the report window's title and text in Report, and closes it.</summary>
+    Public Function ReadReport() As Action(Of Form)
+        Return Sub(f)
+                   Report = f.Text & vbLf & f.Controls("TxtReport").Text
+                   f.Close()
+               End Sub
+    End Function
+
     Private Function IsMessageBox(ByVal mForm As Form) As Boolean
         Return mForm.GetType().Name = "MessageBoxForm"
     End Function
@@ -136,6 +145,7 @@ Public Module Ui
         mAnswers.Clear()
         mSeen.Clear()
         Messages.Clear()
+        Report = Nothing
         mUnanswered = Nothing
         mFailure = Nothing
         File.Delete(Database)
