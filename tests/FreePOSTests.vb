@@ -71,6 +71,9 @@ Public Class FreePOSTests
     Private Function Pay(ByVal amount As String, ByVal ParamArray printed() As Action(Of Form)) As Action(Of Form)
         Return Sub(f)
                    Dim mReceive As Frm_Recevie = CType(f, Frm_Recevie)
+                   For Each mLabel As Label In {mReceive.TxtTotalall, mReceive.TxtChange}
+                       Assert.True(mLabel.Height >= TextRenderer.MeasureText(mLabel.Text, mLabel.Font).Height, mLabel.Name & " is lower than its font's line: no text is drawn")
+                   Next
                    mReceive.TxtRecevie.Text = amount
                    Ui.Answer(printed)
                    mReceive.BtnEnter.PerformClick()

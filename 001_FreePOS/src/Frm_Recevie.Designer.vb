@@ -424,7 +424,7 @@ Partial Class Frm_Recevie
         Me.TxtTotalall.ForeColor = System.Drawing.Color.White
         Me.TxtTotalall.Location = New System.Drawing.Point(111, 0)
         Me.TxtTotalall.Name = "TxtTotalall"
-        Me.TxtTotalall.Size = New System.Drawing.Size(243, 46)
+        Me.TxtTotalall.Size = New System.Drawing.Size(243, 50)
         Me.TxtTotalall.TabIndex = 51
         Me.TxtTotalall.Text = "0.00"
         Me.TxtTotalall.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -436,7 +436,7 @@ Partial Class Frm_Recevie
         Me.TxtChange.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.TxtChange.Location = New System.Drawing.Point(111, 107)
         Me.TxtChange.Name = "TxtChange"
-        Me.TxtChange.Size = New System.Drawing.Size(243, 43)
+        Me.TxtChange.Size = New System.Drawing.Size(243, 50)
         Me.TxtChange.TabIndex = 50
         Me.TxtChange.Text = "0"
         Me.TxtChange.TextAlign = System.Drawing.ContentAlignment.MiddleRight
