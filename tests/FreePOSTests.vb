@@ -62,6 +62,12 @@ Public Class FreePOSTests
                    Assert.Equal(98L, Scalar("Select Quan From Stcode Where Stcode='101'"))
                    Assert.Equal(49L, Scalar("Select Quan From Stcode Where Stcode='102'"))
                    Assert.Equal(1L, Scalar("Select Saledocrun From Docno"))
+                   Exec("Create Trigger Refuse Before Insert On Saledetail Begin Select Raise(Abort, 'refused'); End")
+                   Ui.Answer(Reply())
+                   Sell(mForm, "102")
+                   Assert.Equal(98L, Scalar("Select Quan From Stcode Where Stcode='101'"))
+                   Assert.Equal(49L, Scalar("Select Quan From Stcode Where Stcode='102'"))
+                   Assert.Equal(2L, Scalar("Select Count(*) From Saledetail"))
                End Sub)
     End Sub
 
@@ -143,10 +149,21 @@ Public Class FreePOSTests
                                  mReceive.TxtRecevie.Text = "60"
                                  mReceive.Button5.PerformClick()
                                  mReceive.Close()
+                             End Sub,
+                             Sub(f)
+                                 Dim mReceive As Frm_Recevie = CType(f, Frm_Recevie)
+                                 Ui.Answer(Reply())
+                                 mReceive.BtnClear.PerformClick()
+                                 mReceive.Btn1.PerformClick()
+                                 mReceive.Btn0.PerformClick()
+                                 mReceive.Btn0.PerformClick()
+                                 mReceive.Button5.PerformClick()
+                                 mReceive.Close()
                              End Sub)
                    mForm.BtnReceive.PerformClick()
                    mForm.BtnReceive.PerformClick()
-                   Assert.Equal({"ยอดที่รับมา น้อยกว่ายอดที่ชำระ ", "ต้องกรอกเป็นตัวเลขเท่านั้น ", "เงินทอนยังไม่ได้คำนวณ กรุณากด Enter"}, Ui.Messages)
+                   mForm.BtnReceive.PerformClick()
+                   Assert.Equal({"ยอดที่รับมา น้อยกว่ายอดที่ชำระ ", "ต้องกรอกเป็นตัวเลขเท่านั้น ", "เงินทอนยังไม่ได้คำนวณ กรุณากด Enter", "เงินทอนยังไม่ได้คำนวณ กรุณากด Enter"}, Ui.Messages)
                    Assert.Equal("00001", mForm.LbDocno.Text)
                End Sub)
     End Sub
@@ -279,6 +296,21 @@ Public Class FreePOSTests
                End Sub
     End Function
 
+    ''' <summary>
+    ''' Refuses a calculator that holds no number, then presses F9 in the calculator as the
+    ''' keyboard does: the key reaches the form only through its key preview.
+    ''' </summary>
+    Private Function NoNumberThenF9(ByVal text As String, ByVal button As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim mCalc As Control = f.Controls("Calc")
+                   Ui.Answer(Reply())
+                   mCalc.Text = text
+                   CType(f.Controls(button), Button).PerformClick()
+                   Ui.Invoke(mCalc, "ProcessKeyPreview", Message.Create(mCalc.Handle, &H100, New IntPtr(Keys.F9), IntPtr.Zero))
+                   Assert.False(f.Visible, "F9 did not close " & f.Name)
+               End Sub
+    End Function
+
     <Fact>
     Public Sub F06_Bill_discount_in_percent_or_money()
         Ui.Run(Sub()
@@ -292,6 +324,9 @@ Public Class FreePOSTests
                    mForm.BtnReduce.PerformClick()
                    Assert.Equal("70.00", mForm.TxtTotal.Text)
                    Assert.Equal(20L, Scalar("Select Totalreducemoney From Salehead"))
+                   Ui.Answer(NoNumberThenF9("", "BtnReducemoney"))
+                   mForm.BtnReduce.PerformClick()
+                   Assert.Equal("ต้องกรอกเป็นตัวเลขเท่านั้น ", Ui.Messages.Single())
                End Sub)
     End Sub
 
@@ -310,6 +345,11 @@ Public Class FreePOSTests
                    Assert.Equal(35D, mForm.GridView.GetRowCellValue(0, mForm.GridView.Columns("Amount")))
                    Assert.Equal("125.00", mForm.TxtTotal.Text)
                    Assert.Equal(90L, Scalar("Select Amount From Saledetail Where Stcode='101'"))
+                   Ui.Answer(NoNumberThenF9("", "BtnReducepercent"), NoNumberThenF9("x", "BtnReducemoney"))
+                   mForm.BtnReducelist.PerformClick()
+                   mForm.BtnReducelist.PerformClick()
+                   Assert.Equal("125.00", mForm.TxtTotal.Text)
+                   Assert.Equal(2, Ui.Messages.Count)
                End Sub)
     End Sub
 
@@ -327,6 +367,10 @@ Public Class FreePOSTests
                    Assert.Equal("-", mForm.LbArcode.Text)
                    Assert.Equal("สด", mForm.LbArname.Text)
                    Assert.Equal("-", Scalar("Select Arcode From Salehead Where Docno='00001'"))
+                   Exec("Insert Into Arcode (Arcode, Arname) Values ('C02', 'Nid')")
+                   mForm.TxtAdd.Text = "C02"
+                   mForm.BtnRemoveCustomer.PerformClick()
+                   Assert.Equal({"C02", "Nid", ""}, {mForm.LbArcode.Text, mForm.LbArname.Text, mForm.LbArfax.Text})
                End Sub)
     End Sub
 

@@ -17,6 +17,7 @@ Public Module Ui
     Private ReadOnly mAnswers As New List(Of Action(Of Form))
     Private mInsertAt As Integer = -1
     Private ReadOnly mSeen As New HashSet(Of Form)
+    Private ReadOnly mDialogs As New List(Of Form)
     Private mThread As Thread
     Private mUnanswered As String
     Private mFailure As Exception
@@ -68,6 +69,7 @@ Public Module Ui
         For Each mForm As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not mForm.Modal OrElse Not mForm.Visible OrElse mSeen.Contains(mForm) Then Continue For
             mSeen.Add(mForm)
+            mDialogs.Add(mForm)
             AddHandler mForm.VisibleChanged, AddressOf Hidden
             If IsMessageBox(mForm) Then Messages.Add(MessageText(mForm))
             If mAnswers.Count = 0 Then
@@ -155,10 +157,15 @@ Public Module Ui
         Exec("Update Company Set Companyname='My Shop', Companytel='021234567'")
     End Sub
 
+    ''' <summary>
+    ''' The dialogs go first, while their owner lives: one left to the finalizer would lay out its
+    ''' disposed owner and crash the run.
+    ''' </summary>
     Private Sub CloseAll()
-        For Each mForm As Form In Application.OpenForms.Cast(Of Form).ToList()
+        For Each mForm As Form In mDialogs.Concat(Application.OpenForms.Cast(Of Form)).ToList()
             mForm.Dispose()
         Next
+        mDialogs.Clear()
         FreePOS.My.MyProject.Forms.Frm_Main = Nothing
         FreePOS.My.MyProject.Forms.Frm_Recevie = Nothing
         Application.DoEvents()

@@ -415,7 +415,7 @@ Partial Public Class Frm_Main
         If myFormParameterStrE = "2" Then
             If myFormParameterStrC > 0 Then
                 mTotal = (GridView.GetFocusedRowCellValue("Price") * GridView.GetFocusedRowCellValue("Quan"))
-                mReduceitempercentlist = (mTotal * LbReducepercent.Text / 100)
+                mReduceitempercentlist = (mTotal * Lbreducepercentlist.Text / 100)
                 GridView.SetFocusedRowCellValue(GridView.Columns("Reduceitemmoney"), mReduceitempercentlist)
                 GridView.SetFocusedRowCellValue(GridView.Columns("Reduceitempercent"), myFormParameterStrC)
             Else
@@ -472,6 +472,7 @@ Partial Public Class Frm_Main
             mChkLoop = True
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            mChkLoop = True
         End Try
     End Sub
 

@@ -153,15 +153,15 @@ Partial Public Class Frm_Main
 
                 chkstcode = mySqldr.Item("Arcode")
                 LbArcode.Text = mySqldr.Item("Arcode")
-                LbArtitle.Text = mySqldr.item("Artitle")
-                LbArname.Text = mySqldr.Item("Arname")
-                LbAraddr1.Text = mySqldr.Item("Araddr1")
-                LbAraddr2.Text = mySqldr.Item("Araddr2")
-                LbArtel.Text = mySqldr.Item("Artel")
-                LbArfax.Text = mySqldr.Item("Arfax")
-                LbArmail.Text = mySqldr.Item("Armail")
-                LbArtaxid.Text = mySqldr.Item("Artaxid")
-                LbArbranchcode.Text = mySqldr.Item("Arbranchcode")
+                LbArtitle.Text = mySqldr.item("Artitle").ToString
+                LbArname.Text = mySqldr.Item("Arname").ToString
+                LbAraddr1.Text = mySqldr.Item("Araddr1").ToString
+                LbAraddr2.Text = mySqldr.Item("Araddr2").ToString
+                LbArtel.Text = mySqldr.Item("Artel").ToString
+                LbArfax.Text = mySqldr.Item("Arfax").ToString
+                LbArmail.Text = mySqldr.Item("Armail").ToString
+                LbArtaxid.Text = mySqldr.Item("Artaxid").ToString
+                LbArbranchcode.Text = mySqldr.Item("Arbranchcode").ToString
             Else
                 ' An unknown code falls back to the "-" customer with blank details rather than
                 ' raising an error.

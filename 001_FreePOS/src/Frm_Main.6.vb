@@ -37,6 +37,8 @@ Partial Public Class Frm_Main
                     .ConnectionString = myStrConn
                     .Open()
                 End With
+                ' The four steps run in one transaction, so an error part way rolls all of them back.
+                myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
 
                 Dim Stcode As String = ""
                 Dim Quan As Decimal = 0.0
@@ -220,6 +222,7 @@ Partial Public Class Frm_Main
                     ' The move sits outside the If so that skipped rows still advance the focus.
                     GridView.MoveNext()
                 Next
+                myTr.Commit()
                 myConn.Close()
                 ''Finished Updating Saledetail completed
                 GridView.MoveLast()

@@ -276,8 +276,8 @@ Public Class Frm_Recevie
         Dim mSqlStr As String = ""
         Dim myDt As DataSet
 
-        ' Only database type 0 gets a new connection and adapter here. For other types, the shared
-        ' myConn and myAdapter must already be of the right kind.
+        ' Only database type 0 gets a new connection here. For other types, the shared myConn must
+        ' already be of the right kind.
         Select Case myDatabasetype
             Case 0
                 myConn = New OleDb.OleDbConnection
@@ -303,6 +303,12 @@ Public Class Frm_Recevie
                 Case 0
                     myAdapter = New OleDb.OleDbDataAdapter
                     myAdapter.SelectCommand = New OleDb.OleDbCommand(mSqlStr, myConn)
+                Case 1
+                    myAdapter = New SqlClient.SqlDataAdapter
+                    myAdapter.SelectCommand = New SqlClient.SqlCommand(mSqlStr, myConn)
+                Case 2
+                    myAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter
+                    myAdapter.SelectCommand = New MySql.Data.MySqlClient.MySqlCommand(mSqlStr, myConn)
             End Select
 
             myDt = New DataSet
@@ -395,8 +401,8 @@ Public Class Frm_Recevie
 
     ''' <summary>
     ''' Keeps the box from being empty: clearing it writes "0", which raises TextChanged once more
-    ''' with a non-empty value. The change label drops to 0 while the amount is below the total or
-    ''' is not a number.
+    ''' with a non-empty value. The change label is emptied while the amount is below the total or
+    ''' is not a number, so closing the sale asks for Enter to compute the change.
     ''' </summary>
     Private Sub TxtRecevie_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtRecevie.TextChanged
 
@@ -409,7 +415,7 @@ Public Class Frm_Recevie
         End If
 
         If Not IsNumeric(TxtRecevie.Text) OrElse CDec(TxtRecevie.Text) < CDec(TxtTotalall.Text) Then
-            TxtChange.Text = 0
+            TxtChange.Text = ""
         Else
             If TxtRecevie.Text = "" Then
                 TxtChange.Text = 0

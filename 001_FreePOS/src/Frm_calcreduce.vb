@@ -1,4 +1,6 @@
 Public Class Frm_calcreduce
+    ' Shown when the calculator holds no number, so no discount is handed back.
+    Private mAlertrMsg As String = "ต้องกรอกเป็นตัวเลขเท่านั้น "
     Private Sub Frm_calcreduce_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Reset the shared values on every load so that closing by cancel or F9 hands back no
         ' discount, with E left empty.
@@ -9,12 +11,20 @@ Public Class Frm_calcreduce
 
     Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles BtnReducepercent.Click
         Dim aDecima As Decimal = 0.0
+        If IsNumeric(Calc.Text) = False Then
+            MessageBox.Show(mAlertrMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         aDecima = Calc.Text
         myFormParameterStrD = aDecima
         myFormParameterStrE = "1"
         Me.Close()
     End Sub
     Private Sub BtnReducemoney_Click(sender As Object, e As EventArgs) Handles BtnReducemoney.Click
+        If IsNumeric(Calc.Text) = False Then
+            MessageBox.Show(mAlertrMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         myFormParameterStrB = CDec(Calc.Text)
         ' A money discount zeroes the percent value, so only one kind reaches the caller.
         myFormParameterStrD = 0

@@ -91,6 +91,7 @@ Partial Class Frm_calcreducelist
         Me.Controls.Add(Me.BtnReducemoney)
         Me.Font = New System.Drawing.Font("AngsanaUPC", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.KeyPreview = True
         Me.Margin = New System.Windows.Forms.Padding(3, 6, 3, 6)
         Me.Name = "Frm_calcreducelist"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

@@ -1,4 +1,6 @@
 Public Class Frm_calcreducelist
+    ' Shown when the calculator holds no number, so no discount is handed back.
+    Private mAlertrMsg As String = "ต้องกรอกเป็นตัวเลขเท่านั้น "
     Private Sub Frm_calcreduce_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Reset on every open so that a cancel leaves E empty; only the two discount buttons set E
         ' to "2".
@@ -8,7 +10,10 @@ Public Class Frm_calcreducelist
     End Sub
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReducepercent.Click
         Dim cc As Decimal = 0.0
-        ' CDec throws if the calculator text is not numeric.
+        If IsNumeric(Me.Calc.Text) = False Then
+            MessageBox.Show(mAlertrMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         cc = CDec(Me.Calc.Text)
         myFormParameterStrC = cc
         myFormParameterStrE = "2"
@@ -16,6 +21,10 @@ Public Class Frm_calcreducelist
     End Sub
 
     Private Sub BtnReducemoney_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReducemoney.Click
+        If IsNumeric(Me.Calc.Text) = False Then
+            MessageBox.Show(mAlertrMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         myFormParameterStrB = CDec(Me.Calc.Text)
         myFormParameterStrC = 0
         myFormParameterStrE = "2"
