@@ -46,6 +46,9 @@ Public Class RenbeToTests
                    Assert.Equal("201", mForm.TxtEndcode.Text)
                    Ui.Invoke(mForm, "Frm_adjuststock_KeyDown", mForm, New KeyEventArgs(Keys.F7))
                    Assert.Equal("102,201", Cells(mForm, "Stcode"))
+                   mForm.TxtEndcode.Text = ""
+                   mForm.BtnSeek.PerformClick()
+                   Assert.Equal("102,201", Cells(mForm, "Stcode"))
                End Sub)
     End Sub
 

@@ -60,10 +60,15 @@ Public Class Frm_adjuststock
         Dim myDataSet As DataSet
         Dim mySql As String = ""
         Dim mUseRange As Boolean = False
-        ' Either code alone switches to range mode, and the blank one is passed as an empty
-        ' string, so one filled box can return nothing.
+        ' Either code alone switches to range mode. A blank begin code starts from the first code,
+        ' and a blank end code runs to the last one.
         If Trim(TxtBegincode.Text).Length = 0 And Trim(TxtEndcode.Text).Length = 0 Then
             mySql = "Select * From Stcode Order By Stcode"
+        ElseIf Trim(TxtEndcode.Text).Length = 0 Then
+            mySql = "Select * From Stcode "
+            mySql += "Where Stcode >= ? "
+            mySql += "Order By Stcode"
+            mUseRange = True
         Else
             mySql = "Select * From Stcode "
             mySql += "Where Stcode Between ? And ? "
@@ -82,7 +87,7 @@ Public Class Frm_adjuststock
                 ' OleDb parameters are bound by position, not by name, so these must stay in the
                 ' same order as the ? marks.
                 mySeekCmd.Parameters.AddWithValue("@Begincode", TxtBegincode.Text)
-                mySeekCmd.Parameters.AddWithValue("@Endcode", TxtEndcode.Text)
+                If Trim(TxtEndcode.Text).Length > 0 Then mySeekCmd.Parameters.AddWithValue("@Endcode", TxtEndcode.Text)
             End If
             myAdapter.SelectCommand = mySeekCmd
             myDataSet = New DataSet
@@ -337,6 +342,7 @@ Public Class Frm_adjuststock
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", _
                          MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            myConn.Close()
         End Try
     End Sub
 
