@@ -17,7 +17,7 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F01_Start_connects_and_loads_the_company_row()
+    Public Sub Start_connects_and_loads_the_company_row()
         Ui.Run(Sub()
                    Exec("Update Company Set Settax='2', Taxrate=10, Printtype='3'")
                    Dim mForm As Frm_Main = Start()
@@ -33,7 +33,7 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F01_Start_without_the_database_shows_no_connection()
+    Public Sub Start_without_the_database_shows_no_connection()
         Ui.Run(Sub()
                    File.Delete(Ui.Database)
                    Ui.Answer(Reply(), Reply())
@@ -45,7 +45,7 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F03_Sell_by_code_opens_a_bill_and_takes_stock()
+    Public Sub Sell_by_code_opens_a_bill_and_takes_stock()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    mForm.Btn1.PerformClick()
@@ -84,12 +84,12 @@ Public Class FreePOSTests
                    Ui.Answer(printed)
                    mReceive.BtnEnter.PerformClick()
                    mChange = mReceive.TxtChange.Text
-                   mReceive.Button5.PerformClick()
+                   mReceive.BtnCloseSale.PerformClick()
                End Sub
     End Function
 
     <Fact>
-    Public Sub F13_Payment_previews_the_receipt_and_closes_the_sale()
+    Public Sub Payment_previews_the_receipt_and_closes_the_sale()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    Sell(mForm, "101", "102")
@@ -109,7 +109,7 @@ Public Class FreePOSTests
     <Theory>
     <InlineData("2")>
     <InlineData("3")>
-    Public Sub F13_Payment_prints_a_slip_by_printtype(ByVal printtype As String)
+    Public Sub Payment_prints_a_slip_by_printtype(ByVal printtype As String)
         Dim mFolder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Dim mBefore As Integer = If(Directory.Exists(mFolder), Directory.GetFiles(mFolder, "*.pdf").Length, 0)
         Ui.Run(Sub()
@@ -128,7 +128,7 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F13_Payment_refuses_short_or_non_numeric_money()
+    Public Sub Payment_refuses_short_or_non_numeric_money()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    Sell(mForm, "101")
@@ -147,7 +147,7 @@ Public Class FreePOSTests
                                  Dim mReceive As Frm_Recevie = CType(f, Frm_Recevie)
                                  Ui.Answer(Reply())
                                  mReceive.TxtRecevie.Text = "60"
-                                 mReceive.Button5.PerformClick()
+                                 mReceive.BtnCloseSale.PerformClick()
                                  mReceive.Close()
                              End Sub,
                              Sub(f)
@@ -157,7 +157,7 @@ Public Class FreePOSTests
                                  mReceive.Btn1.PerformClick()
                                  mReceive.Btn0.PerformClick()
                                  mReceive.Btn0.PerformClick()
-                                 mReceive.Button5.PerformClick()
+                                 mReceive.BtnCloseSale.PerformClick()
                                  mReceive.Close()
                              End Sub)
                    mForm.BtnReceive.PerformClick()
@@ -169,7 +169,7 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F13_Tax_mode_3_previews_the_plain_bill()
+    Public Sub Tax_mode_3_previews_the_plain_bill()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    Sell(mForm, "201")
@@ -183,7 +183,7 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F02_Database_setup_saves_the_options_and_connects()
+    Public Sub Database_setup_saves_the_options_and_connects()
         Ui.Run(Sub()
                    File.Delete(Ui.Database)
                    Ui.Answer(Reply(), Reply())
@@ -213,7 +213,7 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F03_Unknown_code_adds_nothing_and_empty_input_warns()
+    Public Sub Unknown_code_adds_nothing_and_empty_input_warns()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    Sell(mForm, "999")
@@ -227,7 +227,7 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F03_Keypad_back_and_clear_edit_the_input()
+    Public Sub Keypad_back_and_clear_edit_the_input()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    mForm.Btn2.PerformClick()
@@ -242,7 +242,7 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F03_Enter_key_in_the_input_sells()
+    Public Sub Enter_key_in_the_input_sells()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    mForm.TxtAdd.Text = "102"
@@ -253,7 +253,7 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F04_Search_picks_a_product_to_sell()
+    Public Sub Search_picks_a_product_to_sell()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    Dim mRows As Integer
@@ -274,7 +274,7 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F05_Quantity_and_price_of_the_focused_line()
+    Public Sub Quantity_and_price_of_the_focused_line()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    Sell(mForm, "101")
@@ -312,7 +312,7 @@ Public Class FreePOSTests
     End Function
 
     <Fact>
-    Public Sub F06_Bill_discount_in_percent_or_money()
+    Public Sub Bill_discount_in_percent_or_money()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    Sell(mForm, "101", "102")
@@ -331,7 +331,7 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F07_Line_discount_in_percent_or_money()
+    Public Sub Line_discount_in_percent_or_money()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    Sell(mForm, "102", "101", "101")
@@ -339,7 +339,7 @@ Public Class FreePOSTests
                    mForm.BtnReducelist.PerformClick()
                    Assert.Equal(10D, mForm.GridView.GetRowCellValue(1, mForm.GridView.Columns("Reduceitemmoney")))
                    Assert.Equal(90D, mForm.GridView.GetRowCellValue(1, mForm.GridView.Columns("Amount")))
-                   mForm.Button23.PerformClick()
+                   mForm.BtnUp.PerformClick()
                    Ui.Answer(Discount("5", "BtnReducemoney"))
                    mForm.BtnReducelist.PerformClick()
                    Assert.Equal(35D, mForm.GridView.GetRowCellValue(0, mForm.GridView.Columns("Amount")))
@@ -354,28 +354,28 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F08_Customer_code_fills_the_customer_or_falls_back_to_cash()
+    Public Sub Customer_code_fills_the_customer_or_falls_back_to_cash()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    mForm.TxtAdd.Text = "C01"
-                   mForm.BtnRemoveCustomer.PerformClick()
+                   mForm.BtnCustomer.PerformClick()
                    Assert.Equal("Somchai", mForm.LbArname.Text)
                    Assert.Equal("0812345678", mForm.LbArtel.Text)
                    Assert.Equal("C01", Scalar("Select Arcode From Salehead Where Docno='00001'"))
                    mForm.TxtAdd.Text = "X9"
-                   mForm.BtnRemoveCustomer.PerformClick()
+                   mForm.BtnCustomer.PerformClick()
                    Assert.Equal("-", mForm.LbArcode.Text)
                    Assert.Equal("สด", mForm.LbArname.Text)
                    Assert.Equal("-", Scalar("Select Arcode From Salehead Where Docno='00001'"))
                    Exec("Insert Into Arcode (Arcode, Arname) Values ('C02', 'Nid')")
                    mForm.TxtAdd.Text = "C02"
-                   mForm.BtnRemoveCustomer.PerformClick()
+                   mForm.BtnCustomer.PerformClick()
                    Assert.Equal({"C02", "Nid", ""}, {mForm.LbArcode.Text, mForm.LbArname.Text, mForm.LbArfax.Text})
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub F09_Tax_mode_goes_included_added_none()
+    Public Sub Tax_mode_goes_included_added_none()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    Sell(mForm, "101")
@@ -391,11 +391,11 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F10_Remove_a_line_then_all_lines_gives_the_stock_back()
+    Public Sub Remove_a_line_then_all_lines_gives_the_stock_back()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    Sell(mForm, "101", "101", "102")
-                   mForm.Button23.PerformClick()
+                   mForm.BtnUp.PerformClick()
                    mForm.BtnRemoveitem.PerformClick()
                    Assert.Equal(1, mForm.GridView.RowCount)
                    Assert.Equal(100L, Scalar("Select Quan From Stcode Where Stcode='101'"))
@@ -410,25 +410,25 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F11_Move_the_focus_up_and_down_the_lines()
+    Public Sub Move_the_focus_up_and_down_the_lines()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    Sell(mForm, "101", "102", "201")
                    Assert.Equal(2, mForm.GridView.FocusedRowHandle)
-                   mForm.Button23.PerformClick()
-                   mForm.Button23.PerformClick()
-                   mForm.Button23.PerformClick()
+                   mForm.BtnUp.PerformClick()
+                   mForm.BtnUp.PerformClick()
+                   mForm.BtnUp.PerformClick()
                    Assert.Equal(0, mForm.GridView.FocusedRowHandle)
-                   mForm.Button22.PerformClick()
+                   mForm.BtnDown.PerformClick()
                    Assert.Equal(1, mForm.GridView.FocusedRowHandle)
-                   mForm.Button22.PerformClick()
-                   mForm.Button22.PerformClick()
+                   mForm.BtnDown.PerformClick()
+                   mForm.BtnDown.PerformClick()
                    Assert.Equal(2, mForm.GridView.FocusedRowHandle)
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub F12_Cancel_the_sale_gives_the_stock_back_and_deletes_the_bill()
+    Public Sub Cancel_the_sale_gives_the_stock_back_and_deletes_the_bill()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    Sell(mForm, "101", "102", "102")
@@ -445,7 +445,7 @@ Public Class FreePOSTests
     End Sub
 
     <Fact>
-    Public Sub F14_Exit_closes_the_main_window()
+    Public Sub Exit_closes_the_main_window()
         Ui.Run(Sub()
                    Dim mForm As Frm_Main = Start()
                    mForm.BtnExit.PerformClick()

@@ -22,7 +22,7 @@ Public Class RenbeToTests
     End Function
 
     <Fact>
-    Public Sub R01_Start_opens_the_window_with_an_empty_grid()
+    Public Sub Start_opens_the_window_with_an_empty_grid()
         Ui.Run(Sub()
                    Dim mForm As Frm_adjuststock = Start()
                    Assert.Equal(0, mForm.GridView.RowCount)
@@ -33,7 +33,7 @@ Public Class RenbeToTests
     End Sub
 
     <Fact>
-    Public Sub R02_Seek_all_or_a_range_picked_with_the_picker()
+    Public Sub Seek_all_or_a_range_picked_with_the_picker()
         Ui.Run(Sub()
                    Dim mForm As Frm_adjuststock = Start()
                    mForm.BtnSeek.PerformClick()
@@ -53,7 +53,7 @@ Public Class RenbeToTests
     End Sub
 
     <Fact>
-    Public Sub R03_Add_rows_from_the_code_cell_refusing_a_listed_code()
+    Public Sub Add_rows_from_the_code_cell_refusing_a_listed_code()
         Ui.Run(Sub()
                    Dim mForm As Frm_adjuststock = Start()
                    mForm.BtnAddItem.PerformClick()
@@ -72,7 +72,7 @@ Public Class RenbeToTests
     End Sub
 
     <Fact>
-    Public Sub R04_Add_an_offset_to_every_row_and_R05_save_it_after_yes()
+    Public Sub Add_an_offset_to_every_row_and_save_it_after_yes()
         Ui.Run(Sub()
                    Dim mForm As Frm_adjuststock = Start()
                    mForm.BtnSeek.PerformClick()
@@ -97,7 +97,7 @@ Public Class RenbeToTests
     End Sub
 
     <Fact>
-    Public Sub R06_Print_the_stock_report_or_open_its_design()
+    Public Sub Print_the_stock_report_or_open_its_design()
         Ui.Run(Sub()
                    Dim mForm As Frm_adjuststock = Start()
                    Ui.Answer(ReadReport(), ReadReport())
@@ -117,7 +117,7 @@ Public Class RenbeToTests
     End Sub
 
     <Fact>
-    Public Sub R07_Clear_keys_and_exit()
+    Public Sub Clear_keys_and_exit()
         Ui.Run(Sub()
                    Dim mForm As Frm_adjuststock = Start()
                    mForm.TxtBegincode.Text = "101"

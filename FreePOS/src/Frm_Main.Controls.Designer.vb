@@ -10,7 +10,7 @@ Partial Class Frm_Main
     Friend WithEvents BtnReceive As System.Windows.Forms.Button
     Friend WithEvents BtnAddprice As System.Windows.Forms.Button
     Friend WithEvents BtnQuan As System.Windows.Forms.Button
-    Friend WithEvents BtnRemoveCustomer As System.Windows.Forms.Button
+    Friend WithEvents BtnCustomer As System.Windows.Forms.Button
     Friend WithEvents BtnReduce As System.Windows.Forms.Button
     Friend WithEvents BtnReducelist As System.Windows.Forms.Button
     Friend WithEvents ButtonSearch As System.Windows.Forms.Button
@@ -60,8 +60,8 @@ Partial Class Frm_Main
     Friend WithEvents Btn8 As System.Windows.Forms.Button
     Friend WithEvents Btn9 As System.Windows.Forms.Button
     Friend WithEvents TxtAdd As System.Windows.Forms.TextBox
-    Friend WithEvents Button22 As System.Windows.Forms.Button
-    Friend WithEvents Button23 As System.Windows.Forms.Button
+    Friend WithEvents BtnDown As System.Windows.Forms.Button
+    Friend WithEvents BtnUp As System.Windows.Forms.Button
     Friend WithEvents BtnRemoveallitem As System.Windows.Forms.Button
     Friend WithEvents BtnRemoveitem As System.Windows.Forms.Button
     Friend WithEvents Panel7 As System.Windows.Forms.Panel

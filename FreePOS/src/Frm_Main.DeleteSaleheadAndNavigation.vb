@@ -103,19 +103,19 @@ Partial Public Class Frm_Main
 
             End With
 
-            Dim div As Integer = 0
+            Dim mRowCount As Integer = 0
             ' All rows are copied out before any update, because the connection allows only one
             ' open reader and the stock queries below need it.
             While mySqldr.Read()
-                mStcode(div) = mySqldr.Item("Stcode")
-                mQuan(div) = mySqldr.Item("Quan")
-                div = div + 1
+                mStcode(mRowCount) = mySqldr.Item("Stcode")
+                mQuan(mRowCount) = mySqldr.Item("Quan")
+                mRowCount = mRowCount + 1
             End While
 
             mySqldr.Close()
 
 
-            For I = 0 To div - 1 Step 1
+            For I = 0 To mRowCount - 1 Step 1
                 mOldQuan = 0
                 mSql = "Select * From Stcode Where Stcode=" & SqlParam(0)
 
@@ -224,7 +224,7 @@ Partial Public Class Frm_Main
         Next
     End Sub
 
-    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
+    Private Sub BtnUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUp.Click
         If GridView.RowCount = 0 Then
             TxtAdd.Focus()
         Else
@@ -240,7 +240,7 @@ Partial Public Class Frm_Main
         End If
     End Sub
 
-    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
+    Private Sub BtnDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDown.Click
         If GridView.RowCount = 0 Then
             TxtAdd.Focus()
         Else

@@ -19,8 +19,8 @@ Partial Class Frm_Main
         Me.Btn_Adddata = New System.Windows.Forms.Button()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.LbComments = New System.Windows.Forms.Label()
-        Me.Button22 = New System.Windows.Forms.Button()
-        Me.Button23 = New System.Windows.Forms.Button()
+        Me.BtnDown = New System.Windows.Forms.Button()
+        Me.BtnUp = New System.Windows.Forms.Button()
         Me.BtnRemoveallitem = New System.Windows.Forms.Button()
         Me.BtnRemoveitem = New System.Windows.Forms.Button()
         Me.Panel7 = New System.Windows.Forms.Panel()
@@ -57,7 +57,7 @@ Partial Class Frm_Main
         Me.BtnReceive = New System.Windows.Forms.Button()
         Me.BtnAddprice = New System.Windows.Forms.Button()
         Me.BtnQuan = New System.Windows.Forms.Button()
-        Me.BtnRemoveCustomer = New System.Windows.Forms.Button()
+        Me.BtnCustomer = New System.Windows.Forms.Button()
         Me.BtnReduce = New System.Windows.Forms.Button()
         Me.BtnReducelist = New System.Windows.Forms.Button()
         Me.ButtonSearch = New System.Windows.Forms.Button()
@@ -254,8 +254,8 @@ Partial Class Frm_Main
         'Panel3
         '
         Me.Panel3.Controls.Add(Me.LbComments)
-        Me.Panel3.Controls.Add(Me.Button22)
-        Me.Panel3.Controls.Add(Me.Button23)
+        Me.Panel3.Controls.Add(Me.BtnDown)
+        Me.Panel3.Controls.Add(Me.BtnUp)
         Me.Panel3.Controls.Add(Me.BtnRemoveallitem)
         Me.Panel3.Controls.Add(Me.BtnRemoveitem)
         Me.Panel3.Controls.Add(Me.Panel7)
@@ -276,41 +276,41 @@ Partial Class Frm_Main
         Me.LbComments.Text = "-"
         Me.LbComments.Visible = False
         '
-        'Button22
+        'BtnDown
         '
-        Me.Button22.BackColor = System.Drawing.Color.White
-        Me.Button22.FlatAppearance.BorderColor = System.Drawing.Color.DeepSkyBlue
-        Me.Button22.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.Button22.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button22.Font = New System.Drawing.Font("AngsanaUPC", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
-        Me.Button22.ForeColor = System.Drawing.Color.DimGray
-        Me.Button22.Image = CType(resources.GetObject("Button22.Image"), System.Drawing.Image)
-        Me.Button22.Location = New System.Drawing.Point(366, 4)
-        Me.Button22.Name = "Button22"
-        Me.Button22.Size = New System.Drawing.Size(119, 60)
-        Me.Button22.TabIndex = 19
-        Me.Button22.TabStop = False
-        Me.Button22.Text = "เลื่อนลง"
-        Me.Button22.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
-        Me.Button22.UseVisualStyleBackColor = False
+        Me.BtnDown.BackColor = System.Drawing.Color.White
+        Me.BtnDown.FlatAppearance.BorderColor = System.Drawing.Color.DeepSkyBlue
+        Me.BtnDown.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.BtnDown.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BtnDown.Font = New System.Drawing.Font("AngsanaUPC", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.BtnDown.ForeColor = System.Drawing.Color.DimGray
+        Me.BtnDown.Image = CType(resources.GetObject("BtnDown.Image"), System.Drawing.Image)
+        Me.BtnDown.Location = New System.Drawing.Point(366, 4)
+        Me.BtnDown.Name = "BtnDown"
+        Me.BtnDown.Size = New System.Drawing.Size(119, 60)
+        Me.BtnDown.TabIndex = 19
+        Me.BtnDown.TabStop = False
+        Me.BtnDown.Text = "เลื่อนลง"
+        Me.BtnDown.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.BtnDown.UseVisualStyleBackColor = False
         '
-        'Button23
+        'BtnUp
         '
-        Me.Button23.BackColor = System.Drawing.Color.White
-        Me.Button23.FlatAppearance.BorderColor = System.Drawing.Color.DeepSkyBlue
-        Me.Button23.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Button23.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button23.Font = New System.Drawing.Font("AngsanaUPC", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
-        Me.Button23.ForeColor = System.Drawing.Color.DimGray
-        Me.Button23.Image = CType(resources.GetObject("Button23.Image"), System.Drawing.Image)
-        Me.Button23.Location = New System.Drawing.Point(245, 4)
-        Me.Button23.Name = "Button23"
-        Me.Button23.Size = New System.Drawing.Size(119, 60)
-        Me.Button23.TabIndex = 18
-        Me.Button23.TabStop = False
-        Me.Button23.Text = "เลื่อนขึ้น"
-        Me.Button23.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
-        Me.Button23.UseVisualStyleBackColor = False
+        Me.BtnUp.BackColor = System.Drawing.Color.White
+        Me.BtnUp.FlatAppearance.BorderColor = System.Drawing.Color.DeepSkyBlue
+        Me.BtnUp.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BtnUp.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BtnUp.Font = New System.Drawing.Font("AngsanaUPC", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.BtnUp.ForeColor = System.Drawing.Color.DimGray
+        Me.BtnUp.Image = CType(resources.GetObject("BtnUp.Image"), System.Drawing.Image)
+        Me.BtnUp.Location = New System.Drawing.Point(245, 4)
+        Me.BtnUp.Name = "BtnUp"
+        Me.BtnUp.Size = New System.Drawing.Size(119, 60)
+        Me.BtnUp.TabIndex = 18
+        Me.BtnUp.TabStop = False
+        Me.BtnUp.Text = "เลื่อนขึ้น"
+        Me.BtnUp.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.BtnUp.UseVisualStyleBackColor = False
         '
         'BtnRemoveallitem
         '
@@ -506,7 +506,7 @@ Partial Class Frm_Main
         Me.Panel5.Controls.Add(Me.BtnReceive)
         Me.Panel5.Controls.Add(Me.BtnAddprice)
         Me.Panel5.Controls.Add(Me.BtnQuan)
-        Me.Panel5.Controls.Add(Me.BtnRemoveCustomer)
+        Me.Panel5.Controls.Add(Me.BtnCustomer)
         Me.Panel5.Controls.Add(Me.BtnReduce)
         Me.Panel5.Controls.Add(Me.BtnReducelist)
         Me.Panel5.Controls.Add(Me.ButtonSearch)
@@ -836,24 +836,24 @@ Partial Class Frm_Main
         Me.BtnQuan.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.BtnQuan.UseVisualStyleBackColor = False
         '
-        'BtnRemoveCustomer
+        'BtnCustomer
         '
-        Me.BtnRemoveCustomer.BackColor = System.Drawing.Color.White
-        Me.BtnRemoveCustomer.FlatAppearance.BorderColor = System.Drawing.Color.DeepSkyBlue
-        Me.BtnRemoveCustomer.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.BtnRemoveCustomer.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.BtnRemoveCustomer.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
-        Me.BtnRemoveCustomer.ForeColor = System.Drawing.Color.DimGray
-        Me.BtnRemoveCustomer.Image = CType(resources.GetObject("BtnRemoveCustomer.Image"), System.Drawing.Image)
-        Me.BtnRemoveCustomer.Location = New System.Drawing.Point(3, 81)
-        Me.BtnRemoveCustomer.Name = "BtnRemoveCustomer"
-        Me.BtnRemoveCustomer.Size = New System.Drawing.Size(118, 71)
-        Me.BtnRemoveCustomer.TabIndex = 9
-        Me.BtnRemoveCustomer.TabStop = False
-        Me.BtnRemoveCustomer.Text = "ลูกค้า"
-        Me.BtnRemoveCustomer.TextAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.BtnRemoveCustomer.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
-        Me.BtnRemoveCustomer.UseVisualStyleBackColor = False
+        Me.BtnCustomer.BackColor = System.Drawing.Color.White
+        Me.BtnCustomer.FlatAppearance.BorderColor = System.Drawing.Color.DeepSkyBlue
+        Me.BtnCustomer.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BtnCustomer.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BtnCustomer.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.BtnCustomer.ForeColor = System.Drawing.Color.DimGray
+        Me.BtnCustomer.Image = CType(resources.GetObject("BtnCustomer.Image"), System.Drawing.Image)
+        Me.BtnCustomer.Location = New System.Drawing.Point(3, 81)
+        Me.BtnCustomer.Name = "BtnCustomer"
+        Me.BtnCustomer.Size = New System.Drawing.Size(118, 71)
+        Me.BtnCustomer.TabIndex = 9
+        Me.BtnCustomer.TabStop = False
+        Me.BtnCustomer.Text = "ลูกค้า"
+        Me.BtnCustomer.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.BtnCustomer.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.BtnCustomer.UseVisualStyleBackColor = False
         '
         'BtnReduce
         '

@@ -10,7 +10,7 @@ Partial Public Class Frm_Main
         Dim myLine As String
         Dim mDatabaseName As String = ""
         Dim mAccountName As String = ""
-        Dim myPd As String = ""
+        Dim myAutoConnect As String = ""
         Dim myDrive As String = ""
         Dim myPath As String = ""
         Dim mSrvName As String = ""
@@ -45,9 +45,9 @@ Partial Public Class Frm_Main
                 If indxstart = 2 Then
                     ' "0" gives 0 and any other text gives 1.
                     If myLine = "0" Then
-                        myPd = 0
+                        myAutoConnect = 0
                     Else
-                        myPd = 1
+                        myAutoConnect = 1
                     End If
                 End If
                 myLine = objReader.ReadLine()
@@ -56,8 +56,8 @@ Partial Public Class Frm_Main
             objReader.Close()
         End Using
 
-        myPd = 1
-        If myPd = "0" Then
+        myAutoConnect = 1
+        If myAutoConnect = "0" Then
             Cursor.Current = Cursors.Default
             Exit Sub
         End If

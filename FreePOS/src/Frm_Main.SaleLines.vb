@@ -172,7 +172,7 @@ Partial Public Class Frm_Main
         Dim mStorage As Decimal
         Dim mPrice As Decimal
         Dim mStcode As String
-        Dim mStdes As String
+        Dim mFound As String
         Dim mQuantity As Decimal
 
         mChkLoop = False
@@ -218,7 +218,7 @@ Partial Public Class Frm_Main
             ' Read was already called, so with rows present the reader sits on the product row
             ' used below.
             If mySqldr.HasRows = True Then
-                mStdes = "N"
+                mFound = "N"
                 mChkstcode = "Y"
 
                 ' Adds the quantity to every row with this code, and refocuses each row so
@@ -228,7 +228,7 @@ Partial Public Class Frm_Main
                     mQuantity = GridView.GetRowCellValue(myX, GridView.Columns("Quan"))
                     If GridView.GetRowCellValue(myX, GridView.Columns("Stcode")) = SeekCode Then
                         GridView.SetRowCellValue(myX, GridView.Columns("Quan"), mQuantity + mQuanstock)
-                        mStdes = "Y"
+                        mFound = "Y"
                     End If
                     GridView.FocusedRowHandle = myX
                     ' Must be True before each call, or CalcAmount skips the row.
@@ -236,8 +236,8 @@ Partial Public Class Frm_Main
                     CalcAmount()
                 Next
 
-                ' mStdes is only a found flag here, "Y" once an existing row matched.
-                If mStdes = "N" Then
+                ' "Y" once an existing row matched.
+                If mFound = "N" Then
                     GridView.AddNewRow()
 
                     'Focus เพื่อทำการบันทึกลง Datasourece และ Dataview

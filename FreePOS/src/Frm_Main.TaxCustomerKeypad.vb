@@ -412,7 +412,7 @@ Partial Public Class Frm_Main
         mChkLoop = True
     End Sub
 
-    Private Sub BtnRemoveCustomer_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnRemoveCustomer.Click
+    Private Sub BtnCustomer_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnCustomer.Click
 
         ' Whitespace-only input is ignored. Otherwise the untrimmed text is passed to the lookup.
         If Trim(TxtAdd.Text).Length > 0 Then

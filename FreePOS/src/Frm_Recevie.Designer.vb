@@ -44,7 +44,7 @@ Partial Class Frm_Recevie
         Me.Btn7 = New System.Windows.Forms.Button()
         Me.Btn8 = New System.Windows.Forms.Button()
         Me.Btn9 = New System.Windows.Forms.Button()
-        Me.Button5 = New System.Windows.Forms.Button()
+        Me.BtnCloseSale = New System.Windows.Forms.Button()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.TxtRecevie = New System.Windows.Forms.TextBox()
         Me.TxtTotalall = New System.Windows.Forms.Label()
@@ -372,23 +372,23 @@ Partial Class Frm_Recevie
         Me.Btn9.Text = "9"
         Me.Btn9.UseVisualStyleBackColor = False
         '
-        'Button5
+        'BtnCloseSale
         '
-        Me.Button5.FlatAppearance.BorderColor = System.Drawing.Color.DeepSkyBlue
-        Me.Button5.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
-        Me.Button5.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Button5.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button5.Font = New System.Drawing.Font("AngsanaUPC", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
-        Me.Button5.Image = CType(resources.GetObject("Button5.Image"), System.Drawing.Image)
-        Me.Button5.Location = New System.Drawing.Point(10, 494)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(353, 54)
-        Me.Button5.TabIndex = 41
-        Me.Button5.TabStop = False
-        Me.Button5.Text = "ปิดการขาย (F2)"
-        Me.Button5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Button5.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.Button5.UseVisualStyleBackColor = True
+        Me.BtnCloseSale.FlatAppearance.BorderColor = System.Drawing.Color.DeepSkyBlue
+        Me.BtnCloseSale.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.BtnCloseSale.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BtnCloseSale.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BtnCloseSale.Font = New System.Drawing.Font("AngsanaUPC", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.BtnCloseSale.Image = CType(resources.GetObject("BtnCloseSale.Image"), System.Drawing.Image)
+        Me.BtnCloseSale.Location = New System.Drawing.Point(10, 494)
+        Me.BtnCloseSale.Name = "BtnCloseSale"
+        Me.BtnCloseSale.Size = New System.Drawing.Size(353, 54)
+        Me.BtnCloseSale.TabIndex = 41
+        Me.BtnCloseSale.TabStop = False
+        Me.BtnCloseSale.Text = "ปิดการขาย (F2)"
+        Me.BtnCloseSale.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.BtnCloseSale.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.BtnCloseSale.UseVisualStyleBackColor = True
         '
         'Panel3
         '
@@ -483,7 +483,7 @@ Partial Class Frm_Recevie
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(376, 575)
         Me.Controls.Add(Me.Panel3)
-        Me.Controls.Add(Me.Button5)
+        Me.Controls.Add(Me.BtnCloseSale)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.Panel1)
@@ -520,7 +520,7 @@ Partial Class Frm_Recevie
     Friend WithEvents Btn7 As System.Windows.Forms.Button
     Friend WithEvents Btn8 As System.Windows.Forms.Button
     Friend WithEvents Btn9 As System.Windows.Forms.Button
-    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents BtnCloseSale As System.Windows.Forms.Button
     Friend WithEvents BtnClear As System.Windows.Forms.Button
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents TxtTotalall As System.Windows.Forms.Label

@@ -151,14 +151,14 @@ Public Class Frm_Recevie
     End Sub
 
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub BtnCloseSale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCloseSale.Click
         CloseSale()
 
     End Sub
 
     ''' <summary>
     ''' Ends the sale: revalidates the entry, requires a calculated change, resets the main screen
-    ''' and its grid, then closes this form. Reached from Button5 and F2.
+    ''' and its grid, then closes this form. Reached from BtnCloseSale and F2.
     ''' </summary>
     Private Sub CloseSale()
 
@@ -451,19 +451,19 @@ Public Class Frm_Recevie
 
         Dim report As New StiReport
         Dim myDt As DataSet
-        Dim mSqlStr As String = ""
         Dim mReportFile As String = ""
+        Dim mTaxtype As String = ""
         ' LbFont is a hidden label whose Text selects the report: only "3" loads
         ' Rep_saletempbill.mrt, and anything else loads Rep_saletaxbillreceipttax.mrt.
-        mReportFile = LbFont.Text
+        mTaxtype = LbFont.Text
 
-        If mReportFile <> "3" Then
-            mSqlStr = myReportPath & "\Rep_saletaxbillreceipttax.mrt"
+        If mTaxtype <> "3" Then
+            mReportFile = myReportPath & "\Rep_saletaxbillreceipttax.mrt"
         Else
-            mSqlStr = myReportPath & "\Rep_saletempbill.mrt"
+            mReportFile = myReportPath & "\Rep_saletempbill.mrt"
         End If
 
-        Dim mMsg As String = ""
+        Dim mSqlStr As String = ""
 
         Try
             Cursor.Current = Cursors.WaitCursor
@@ -474,14 +474,14 @@ Public Class Frm_Recevie
                 .Open()
             End With
 
-            mMsg = "Select * From View_sale Where Docno=@Docno Order By Item"
+            mSqlStr = "Select * From View_sale Where Docno=@Docno Order By Item"
             Select Case myDatabasetype
                 Case 0
                     myAdapter = New OleDb.OleDbDataAdapter
                     ' OleDb only understands positional "?" markers, so the named marker is
                     ' swapped out. The parameter name is then ignored and only its position
                     ' counts.
-                    myAdapter.SelectCommand = New OleDb.OleDbCommand(Replace(mMsg, "@Docno", "?"), myConn)
+                    myAdapter.SelectCommand = New OleDb.OleDbCommand(Replace(mSqlStr, "@Docno", "?"), myConn)
                     ' The document number bound here is this form's own caption (Text), not a text
                     ' box. The caller has to set the caption to the sale's Docno before printing,
                     ' otherwise the lookup runs against whatever caption is set.
@@ -489,11 +489,11 @@ Public Class Frm_Recevie
 
                 Case 1
                     myAdapter = New SqlClient.SqlDataAdapter
-                    myAdapter.SelectCommand = New SqlClient.SqlCommand(mMsg, myConn)
+                    myAdapter.SelectCommand = New SqlClient.SqlCommand(mSqlStr, myConn)
                     myAdapter.SelectCommand.Parameters.AddWithValue("@Docno", Text)
                 Case 2
                     myAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter
-                    myAdapter.SelectCommand = New MySql.Data.MySqlClient.MySqlCommand(mMsg, myConn)
+                    myAdapter.SelectCommand = New MySql.Data.MySqlClient.MySqlCommand(mSqlStr, myConn)
                     myAdapter.SelectCommand.Parameters.AddWithValue("@Docno", Text)
             End Select
 
@@ -515,7 +515,7 @@ Public Class Frm_Recevie
             End If
 
             report.ScriptLanguage = StiReportLanguageType.VB
-            report.Load(mSqlStr)
+            report.Load(mReportFile)
 
             ' Variables are set through report.Item on the compiled report, so Compile has to run
             ' before them.

@@ -9,14 +9,14 @@ Public Class Frm_calcreduce
         myFormParameterStrE = ""
     End Sub
 
-    Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles BtnReducepercent.Click
-        Dim aDecima As Decimal = 0.0
+    Private Sub BtnReducepercent_Click(sender As Object, e As EventArgs) Handles BtnReducepercent.Click
+        Dim mPercent As Decimal = 0.0
         If IsNumeric(Calc.Text) = False Then
             MessageBox.Show(mAlertrMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
-        aDecima = Calc.Text
-        myFormParameterStrD = aDecima
+        mPercent = Calc.Text
+        myFormParameterStrD = mPercent
         myFormParameterStrE = "1"
         Me.Close()
     End Sub

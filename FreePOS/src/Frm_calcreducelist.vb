@@ -1,21 +1,21 @@
 Public Class Frm_calcreducelist
     ' Shown when the calculator holds no number, so no discount is handed back.
     Private mAlertrMsg As String = "ต้องกรอกเป็นตัวเลขเท่านั้น "
-    Private Sub Frm_calcreduce_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_calcreducelist_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Reset on every open so that a cancel leaves E empty; only the two discount buttons set E
         ' to "2".
         myFormParameterStrC = 0
         myFormParameterStrB = 0
         myFormParameterStrE = ""
     End Sub
-    Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReducepercent.Click
-        Dim cc As Decimal = 0.0
+    Private Sub BtnReducepercent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReducepercent.Click
+        Dim mPercent As Decimal = 0.0
         If IsNumeric(Me.Calc.Text) = False Then
             MessageBox.Show(mAlertrMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
-        cc = CDec(Me.Calc.Text)
-        myFormParameterStrC = cc
+        mPercent = CDec(Me.Calc.Text)
+        myFormParameterStrC = mPercent
         myFormParameterStrE = "2"
         Me.Close()
     End Sub
@@ -35,7 +35,7 @@ Public Class Frm_calcreducelist
         Me.Close()
     End Sub
 
-    Private Sub Frm_calcreduce_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub Frm_calcreducelist_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Enter Then
             SendKeys.SendWait("{Tab}")
         ElseIf e.KeyCode = Keys.Down Then
@@ -51,7 +51,7 @@ Public Class Frm_calcreducelist
         End If
     End Sub
 
-    Private Sub Frm_calcreduce_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub Frm_calcreducelist_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyDown already turns Enter into Tab, so the carriage return is swallowed here.
         If e.KeyChar = vbCr Then
             e.Handled = True

@@ -245,17 +245,17 @@ Public Class Frm_adjuststock
 
     Private Sub BtnCost_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCost.Click
         If GridView.RowCount = 0 Then Exit Sub
-        Dim mSumqty, mQty As Decimal
-        mSumqty = 0.0
-        mQty = 0.0
+        Dim mSumcost, mCost As Decimal
+        mSumcost = 0.0
+        mCost = 0.0
         ' Walks every row by moving the focus and adds the offset to its cost. For example, 10.00
         ' with an offset of -2.50 gives 7.50. Nothing stops a value going below zero. The change
         ' stays in the grid until it is saved.
         GridView.MoveFirst()
         For mLoop As Integer = 0 To GridView.RowCount - 1
-            mQty = GridView.GetFocusedRowCellValue("Cost")
-            mSumqty = mQty + TxtCost.Value
-            GridView.SetFocusedRowCellValue(GridView.Columns("Cost"), mSumqty)
+            mCost = GridView.GetFocusedRowCellValue("Cost")
+            mSumcost = mCost + TxtCost.Value
+            GridView.SetFocusedRowCellValue(GridView.Columns("Cost"), mSumcost)
             GridView.MoveNext()
         Next
         ' The offset is reset so a second click does not apply it twice.
@@ -263,15 +263,15 @@ Public Class Frm_adjuststock
     End Sub
 
     Private Sub BtnPrice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrice.Click
-        Dim mSumqty, mQty As Decimal
-        mSumqty = 0.0
-        mQty = 0.0
+        Dim mSumprice, mPrice As Decimal
+        mSumprice = 0.0
+        mPrice = 0.0
         ' Same walk as BtnCost, applied to selling price. Focus ends on the last row.
         GridView.MoveFirst()
         For mLoop As Integer = 0 To GridView.RowCount - 1
-            mQty = GridView.GetFocusedRowCellValue("Price")
-            mSumqty = mQty + TxtPrice.Value
-            GridView.SetFocusedRowCellValue(GridView.Columns("Price"), mSumqty)
+            mPrice = GridView.GetFocusedRowCellValue("Price")
+            mSumprice = mPrice + TxtPrice.Value
+            GridView.SetFocusedRowCellValue(GridView.Columns("Price"), mSumprice)
             GridView.MoveNext()
         Next
         TxtPrice.Value = 0.0
