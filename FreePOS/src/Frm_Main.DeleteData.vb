@@ -6,12 +6,10 @@ Partial Public Class Frm_Main
         Dim mRead As OleDb.OleDbDataReader
         Dim mSql As String
         Dim mCount As Integer
-        Dim mQuan As Decimal
         Dim mOnhand As Decimal
 
         Dim mGroup() As String
         Dim mQGroup() As String
-        Dim mGroupQ As String
         Dim I As Integer
         Dim Row As Integer
 
@@ -53,9 +51,7 @@ Partial Public Class Frm_Main
             ' The header check runs first, so a transaction is started only for a document that
             ' exists. Only Saledetail rows are deleted; Salehead is only checked.
             mTrans = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
-            mGroupQ = ""
             mOnhand = 0
-            mQuan = 0
             mCount = 0
             mSql = "Select Count(*) As mCount From View_sale "
             mSql = mSql & " Where Docno=? "

@@ -58,8 +58,7 @@ Partial Public Class Frm_Main
 
             myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
 
-            Dim mItemDeleted As String = ""
-            Dim mOldQuan, mCurQuan As Decimal
+            Dim mOldQuan As Decimal
             Dim mStcode(), mQuan() As String
             Dim mCount As Integer = 0
             Dim I As Integer

@@ -9,14 +9,8 @@ Partial Public Class Frm_Main
         Dim mySFile As String = Application.StartupPath & "\" & "DatabaseOption.txt"
         Dim myLine As String
         Dim mDatabaseName As String = ""
-        Dim mAccountName As String = ""
         Dim myAutoConnect As String = ""
-        Dim myDrive As String = ""
-        Dim myPath As String = ""
-        Dim mSrvName As String = ""
-        Dim mDbName As String = ""
         Dim indxstart As Integer
-        Dim mMyDatabasetype As String = "S"
 
         ' Without the settings file the form exits here, so the status labels, tax buttons, date
         ' and time and SetTemp are all left unset.

@@ -11,7 +11,6 @@ Partial Public Class Frm_Main
         ' on.
         mChkLoop = False
         Dim ds As DataSet
-        Dim myX As Integer
         Dim Sql As String
 
 
@@ -163,15 +162,6 @@ Partial Public Class Frm_Main
 
         Dim myX As Integer
         Dim sql As String
-        Dim dr As OleDb.OleDbDataReader
-
-        Dim mArcode As String
-        Dim mBracode As String
-        Dim mUsecount As Integer
-
-        Dim mStorage As Decimal
-        Dim mPrice As Decimal
-        Dim mStcode As String
         Dim mFound As String
         Dim mQuantity As Decimal
 
@@ -209,12 +199,6 @@ Partial Public Class Frm_Main
             End With
 
             mySqldr.Read()
-            mArcode = ""
-            mBracode = ""
-            mStcode = ""
-            mStorage = 0
-            mPrice = 0
-            mUsecount = 0
             ' Read was already called, so with rows present the reader sits on the product row
             ' used below.
             If mySqldr.HasRows = True Then
@@ -360,11 +344,6 @@ Partial Public Class Frm_Main
 
     Private Sub BtnReducelist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReducelist.Click
 
-
-        Dim mTotal As Decimal = 0
-        Dim mReduceitemmoney As Decimal = 0
-        Dim mReduceitempercent As Decimal = 0
-
         If LbDocno.Text = "-" Then
             TxtAdd.Focus()
             Exit Sub
@@ -404,8 +383,6 @@ Partial Public Class Frm_Main
     End Function
 
     Private Sub CalcReducelist()
-        Dim mQuantity As Decimal = 0
-
         Dim mReduceitemmoneylist As Decimal = 0
         Dim mReduceitempercentlist As Decimal = 0
         Dim mTotal As Decimal = 0
@@ -445,7 +422,6 @@ Partial Public Class Frm_Main
         Dim mTotal As Decimal = 0
         Dim mReducepercent As Decimal = GridView.GetFocusedRowCellValue("Reduceitempercent")
         Dim mRowreducemoney As Decimal = 0
-        Dim mTotalpercent As Decimal = 0
 
 
         Try

@@ -8,7 +8,6 @@ Partial Public Class Frm_Main
     ''' </summary>
     Private Sub AddSaledetail()
         Dim mCmd As String = ""
-        Dim myDataReader As OleDb.OleDbDataReader
         'ให้ทำการบันทึกไฟล์ ลงตาราง Saledetail
         Dim LineId As Integer
         Dim mSaledetail() As String
@@ -19,7 +18,6 @@ Partial Public Class Frm_Main
         If Trim(LbDocno.Text).Length = 0 Then
             MessageBox.Show(mWarningMsg1, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Else
-            Dim MytransA As OleDb.OleDbTransaction
             ' Only database type 0 gets a new connection and command here; any other type reuses
             ' the myConn and myCmd it already has.
             Select Case myDatabasetype

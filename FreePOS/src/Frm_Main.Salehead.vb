@@ -92,8 +92,6 @@ Partial Public Class Frm_Main
     ''' </summary>
     Private Sub AddDatahead()
         Dim mSql As String
-        Dim reader As OleDb.OleDbDataReader
-        Dim tran As OleDb.OleDbTransaction
 
         ' Only an empty or blank number is rejected; the "-" set on cancel passes this check.
         If Trim(LbDocno.Text).Length = 0 Then
@@ -228,8 +226,6 @@ Partial Public Class Frm_Main
     ''' </summary>
     Private Sub EditDatahead()
         Dim mSql As String
-        Dim reader As OleDb.OleDbDataReader
-        Dim tran As OleDb.OleDbTransaction
 
         If Trim(LbDocno.Text).Length = 0 Then
             MessageBox.Show(mWarningMsg1, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

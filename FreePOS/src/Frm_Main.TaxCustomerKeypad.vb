@@ -30,11 +30,10 @@ Partial Public Class Frm_Main
             LbAmount.Text = Amount.SummaryItem.SummaryValue
 
             Dim chkType As String
-            Dim DecDis, DecDisY, DecSum As Decimal
+            Dim DecDis, DecDisY As Decimal
 
             DecDisY = 0
             DecDis = 0
-            DecSum = 0
 
             '------ คำนวณจำนวนเงินจากส่วนลด -------
             If myFormParameterStrE = "1" Then
@@ -111,9 +110,6 @@ Partial Public Class Frm_Main
         '------------------- Get Arcode ------------------------
 
         Dim strSql As String = ""
-        Dim strsql1 As String = ""
-        Dim strsql2 As String = ""
-        Dim chkstcode As String
 
         Try
 
@@ -145,13 +141,11 @@ Partial Public Class Frm_Main
             ' current. Any further matches are ignored.
             mySqldr.Read()
 
-            chkstcode = ""
             If mySqldr.HasRows = True Then
 
                 ' mChkstcode is only ever set to "Y" here. A failed lookup does not reset it.
                 mChkstcode = "Y"
 
-                chkstcode = mySqldr.Item("Arcode")
                 LbArcode.Text = mySqldr.Item("Arcode")
                 LbArtitle.Text = mySqldr.item("Artitle").ToString
                 LbArname.Text = mySqldr.Item("Arname").ToString

@@ -623,7 +623,6 @@ Public Class Frm_Recevie
             Dim mAmount As String = ""
 
             Dim mFont As Font
-            Dim mFontBold As Font
             Dim mFontBig As Font
 
 
@@ -637,7 +636,6 @@ Public Class Frm_Recevie
             Dim mTaxBranchTel As String = ""
 
             mFont = LbFont.Font
-            mFontBold = LbFontBold.Font
             mFontBig = LbFontBig.Font
 
             e.Graphics.DrawString(myCompanyName, mFontBig, Brushes.Black, intNumLeft, intNumTop)
@@ -834,7 +832,6 @@ Public Class Frm_Recevie
             Dim mAmount As String = ""
 
             Dim mFont As Font
-            Dim mFontBold As Font
             Dim mFontBig As Font
 
 
@@ -843,7 +840,6 @@ Public Class Frm_Recevie
             Dim mTaxBranchDes As String = ""
 
             mFont = LbFont.Font
-            mFontBold = LbFontBold.Font
             mFontBig = LbFontBig.Font
 
             e.Graphics.DrawString(myCompanyName, mFontBig, Brushes.Black, intNumLeft, intNumTop)

@@ -208,14 +208,7 @@ Public Class Frm_adjuststock
             End With
             ' When the code is not found, the focused row is left as it was.
             dr.Read()
-            Dim myCheck As String = ""
-            Dim vMemcode, vStcode As String
-            Dim mNetamount As Decimal
-            vMemcode = ""
-            vStcode = ""
-            mNetamount = 0.0
             If dr.HasRows Then
-                myCheck = dr.Item("Stcode")
                 Call GridView.SetFocusedRowCellValue(GridView.Columns("Stcode"), dr("Stcode"))
                 Call GridView.SetFocusedRowCellValue(GridView.Columns("Stdes"), dr("Stdes"))
                 Call GridView.SetFocusedRowCellValue(GridView.Columns("Usecount"), dr("Usecount"))
