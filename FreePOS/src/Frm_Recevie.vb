@@ -303,7 +303,7 @@ Public Class Frm_Recevie
                 Case 0
                     myAdapter = New OleDb.OleDbDataAdapter
                     myAdapter.SelectCommand = New OleDb.OleDbCommand(mSqlStr, myConn)
-                Case 1
+                Case ClassLibrary.EnumDatabaseType.mySqlserver
                     myAdapter = New SqlClient.SqlDataAdapter
                     myAdapter.SelectCommand = New SqlClient.SqlCommand(mSqlStr, myConn)
                 Case 2
@@ -443,7 +443,7 @@ Public Class Frm_Recevie
         Select Case myDatabasetype
             Case 0
                 myConn = New OleDb.OleDbConnection
-            Case 1
+            Case ClassLibrary.EnumDatabaseType.mySqlserver
                 myConn = New SqlClient.SqlConnection
             Case 2
                 myConn = New MySql.Data.MySqlClient.MySqlConnection
@@ -487,7 +487,7 @@ Public Class Frm_Recevie
                     ' otherwise the lookup runs against whatever caption is set.
                     myAdapter.SelectCommand.Parameters.AddWithValue("@Docno", Text)
 
-                Case 1
+                Case ClassLibrary.EnumDatabaseType.mySqlserver
                     myAdapter = New SqlClient.SqlDataAdapter
                     myAdapter.SelectCommand = New SqlClient.SqlCommand(mSqlStr, myConn)
                     myAdapter.SelectCommand.Parameters.AddWithValue("@Docno", Text)
@@ -568,7 +568,7 @@ Public Class Frm_Recevie
             Case 0
                 myConn = New OleDb.OleDbConnection
                 myCmd = New OleDb.OleDbCommand
-            Case 1
+            Case ClassLibrary.EnumDatabaseType.mySqlserver
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
             Case 2
@@ -593,7 +593,7 @@ Public Class Frm_Recevie
                     myAdapter.SelectCommand = New OleDb.OleDbCommand(Replace(mySql, "@Docno", "?"), myConn)
                     myAdapter.SelectCommand.Parameters.AddWithValue("@Docno", Text)
 
-                Case 1
+                Case ClassLibrary.EnumDatabaseType.mySqlserver
                     myAdapter = New SqlClient.SqlDataAdapter
                     myAdapter.SelectCommand = New SqlClient.SqlCommand(mySql, myConn)
                     myAdapter.SelectCommand.Parameters.AddWithValue("@Docno", Text)
@@ -778,7 +778,7 @@ Public Class Frm_Recevie
             Case 0
                 myConn = New OleDb.OleDbConnection
                 myCmd = New OleDb.OleDbCommand
-            Case 1
+            Case ClassLibrary.EnumDatabaseType.mySqlserver
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
             Case 2
@@ -803,7 +803,7 @@ Public Class Frm_Recevie
                     myAdapter.SelectCommand = New OleDb.OleDbCommand(Replace(mySql, "@Docno", "?"), myConn)
                     myAdapter.SelectCommand.Parameters.AddWithValue("@Docno", Text)
 
-                Case 1
+                Case ClassLibrary.EnumDatabaseType.mySqlserver
                     myAdapter = New SqlClient.SqlDataAdapter
                     myAdapter.SelectCommand = New SqlClient.SqlCommand(mySql, myConn)
                     myAdapter.SelectCommand.Parameters.AddWithValue("@Docno", Text)
