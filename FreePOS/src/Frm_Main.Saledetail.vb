@@ -101,7 +101,7 @@ Partial Public Class Frm_Main
                         .CommandType = CommandType.Text
                         .CommandText = mCmd
                         .Parameters.Clear()
-                        .Parameters.AddWithValue("?", Convert.ToString(mSaledetail(intRowcureent)))
+                        .Parameters.AddWithValue("?", mSaledetail(intRowcureent))
                         .Connection = myConn
                         mySqldr = .ExecuteReader
                     End With
@@ -118,8 +118,8 @@ Partial Public Class Frm_Main
                         .CommandType = CommandType.Text
                         .CommandText = mCmd
                         .Parameters.Clear()
-                        .Parameters.AddWithValue("?", CDec(mPrivQuan))
-                        .Parameters.AddWithValue("?", Convert.ToString(mSaledetail(intRowcureent)))
+                        .Parameters.AddWithValue("?", mPrivQuan)
+                        .Parameters.AddWithValue("?", mSaledetail(intRowcureent))
                         .Connection = myConn
                         .Transaction = myTr
                         .ExecuteNonQuery()
@@ -209,7 +209,7 @@ Partial Public Class Frm_Main
                             .CommandType = CommandType.Text
                             .CommandText = mCmd
                             .Parameters.Clear()
-                            .Parameters.AddWithValue("?", CDec(NewQuan))
+                            .Parameters.AddWithValue("?", NewQuan)
                             .Parameters.AddWithValue("?", Stcode)
                             .Connection = myConn
                             .Transaction = myTr
